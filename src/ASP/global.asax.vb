@@ -1,0 +1,6 @@
+Namespace ASP
+    ''' <summary>The application class, as ASP.NET compiles global.asax; Mono takes it from bin/global.asax.compiled.</summary>
+    Public Class global_asax
+        Inherits System.Web.HttpApplication
+    End Class
+End Namespace
