@@ -7,6 +7,7 @@ Imports System.Web.UI.WebControls
 Namespace ASP
 Public Class emr_doclabresults_aspx
     Inherits Global.EMR_DocLabResults
+    Implements System.Web.SessionState.IRequiresSessionState
 
     Private Shared __initialized As Boolean
 
