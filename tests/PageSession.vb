@@ -28,15 +28,15 @@ Public Class PageSession
         Return Html
     End Function
 
-    ''' <summary>The grid's rows as "name|sort order|Y or N", and the input name prefix of each row.</summary>
+    ''' <summary>The grid's rows as "SLNO|name|sort order|Y or N".</summary>
     Public Function Rows() As List(Of String)
-        Return (From row As Match In Regex.Matches(Html, "lblProcedure"">([^<]*)<[\s\S]*?name=""(grdProcedure\$ctl\d+\$)txtSortOrder""[^>]*?(?:value=""(\d*)"")?[^>]*>[\s\S]*?chkMark""([^>]*)>")
-                Select row.Groups(1).Value & "|" & row.Groups(3).Value & "|" & If(row.Groups(4).Value.Contains("checked"), "Y", "N")).ToList()
+        Return (From row As Match In Regex.Matches(Html, "lblSlno[^>]*>(\d+)<[\s\S]*?lblProcedure[^>]*>([^<]*)<[\s\S]*?\$txtSortOrder""(?:[^>]*value=""(\d*)"")?[^>]*>[\s\S]*?\$chkMark""([^>]*)>")
+                Select row.Groups(1).Value & "|" & row.Groups(2).Value & "|" & row.Groups(3).Value & "|" & If(row.Groups(4).Value.Contains("checked"), "Y", "N")).ToList()
     End Function
 
-    ''' <summary>The input name prefix of the grid row that shows the procedure.</summary>
+    ''' <summary>The input name prefix of the grid row that shows the procedure, as "grdProcedure$ctl05$".</summary>
     Public Function RowOf(ByVal procedure As String) As String
-        Return Regex.Match(Html, Regex.Escape(procedure) & "<[\s\S]*?name=""(grdProcedure\$ctl\d+\$)").Groups(1).Value
+        Return Regex.Match(Html, ">" & procedure & "<[\s\S]*?name=""(grdProcedure\$ctl\d+\$)").Groups(1).Value
     End Function
 
     Private Shared Function Attribute(ByVal tag As String, ByVal name As String) As String
