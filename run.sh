@@ -18,7 +18,7 @@ mkdir -p run
 pkill -f fastcgi-mono-server4 || true
 nohup fastcgi-mono-server4 /applications=/:"$PWD/site" /socket=tcp:127.0.0.1:9000 >run/fastcgi.log 2>&1 &
 nginx -p "$PWD/" -c nginx.conf
-until curl -s -o /dev/null http://127.0.0.1:8080/SignIn.ashx; do sleep 1; done
+until curl -sf -o /dev/null http://127.0.0.1:8080/SignIn.ashx; do sleep 1; done
 if [ "$1" = test ]; then
     dotnet test tests
 else
