@@ -39,4 +39,5 @@ INSERT INTO lab_procedure VALUES
 
 INSERT INTO doc_lab_favourite VALUES
     ('D001', 'L07', 1), ('D001', 'L01', 2), ('D001', 'L13', 3),
-    ('D002', 'L06', 1), ('D002', 'L04', 2);
+    ('D002', 'L06', 1), ('D002', 'L04', 2),
+    ('D004', 'L15', 1);
