@@ -9,7 +9,7 @@ Namespace Cylaza.Mediware.CAS.Core
         ''' <summary>Sends a request with no doctor signed in to the sign-in page.</summary>
         Public Sub CheckSession()
             Dim context As HttpContext = HttpContext.Current
-            If context.Session Is Nothing OrElse String.IsNullOrEmpty(CStr(context.Session("DoCode"))) Then
+            If String.IsNullOrEmpty(CStr(context.Session("DoCode"))) Then
                 context.Response.Redirect("~/SignIn.ashx")
             End If
         End Sub
