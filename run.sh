@@ -14,8 +14,9 @@ mysqladmin ping >/dev/null 2>&1 || service mariadb start
 if [ "$1" = test ] || ! mysql -e 'USE emr' 2>/dev/null; then mysql < src/Schema.sql; fi
 dotnet build src
 mkdir -p run
-[ -f run/nginx.pid ] && nginx -p "$PWD/" -c nginx.conf -s stop 2>/dev/null && sleep 1
+pkill -f 'nginx -p' || true
 pkill -f fastcgi-mono-server4 || true
+sleep 1
 nohup fastcgi-mono-server4 /applications=/:"$PWD/site" /socket=tcp:127.0.0.1:9000 >run/fastcgi.log 2>&1 &
 nginx -p "$PWD/" -c nginx.conf
 until curl -sf -o /dev/null http://127.0.0.1:8080/SignIn.ashx; do sleep 1; done
