@@ -2,6 +2,9 @@ Imports System.Net
 Imports System.Net.Http
 Imports System.Text.RegularExpressions
 
+' One test at a time: the tests share one database, and Mono's JIT has crashed the test host when two tests started at once.
+<Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>A browser's session with the running site (run.sh): it signs in and posts the page's form back.</summary>
 Public Class PageSession
     Public Const Site As String = "http://127.0.0.1:8080"
