@@ -138,7 +138,7 @@ Partial Class EMR_DocLabResults
                 End If
             End If
 
-            Return True
+            Return False
         Catch ex As Exception
             Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")

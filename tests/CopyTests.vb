@@ -11,6 +11,9 @@ Public Class CopyTests
         Assert.Contains("ShowSuccess();", page.Html)
         Assert.Contains("value=""Samuel Okafor""", page.Html)
         Assert.Equal({"3|Blood Sugar Fasting|2|Y", "11|HbA1c|1|Y", "28|Urine Routine|1|Y"}, page.Rows().Where(Function(r) r.EndsWith("Y")))
+        page.Post("btCopy", "Copy", "hidHeight", "40")
+        page.Post("btTrnsfer", "Transfer", "txtCopyDocFrom", "Meera", "hidCopyDocFrom", "", "txtCopyDocTo", "Samuel Okafor", "hidCopyDocTo", "D004")
+        Assert.Contains("ShowError('Error','Items Cannot be Saved.');", page.Html)
     End Sub
 
     <Fact>
