@@ -37,7 +37,7 @@ Partial Class EMR_DocLabResults
     Private Sub RunScript(ByVal Script As String)
         ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), DateTime.Now.ToString("yyyyMMddHHmmss") & CStr(Rnd(1500)), Script, True)
     End Sub
-    Private Function loadDiagnosis(Optional ByVal bFavourites As Boolean = True) As Boolean
+    Private Function LoadProcedures(Optional ByVal bFavourites As Boolean = True) As Boolean
         Dim DocLabResultsBLL As New DocLabResultsBLL()
 
         Dim dt As New DataTable()
@@ -151,7 +151,7 @@ Partial Class EMR_DocLabResults
     End Function
     Protected Sub grdProcedure_PageIndexChanging(sender As Object, e As GridViewPageEventArgs) Handles grdProcedure.PageIndexChanging
         grdProcedure.PageIndex = e.NewPageIndex
-        loadDiagnosis(hidFav.Value)
+        LoadProcedures(hidFav.Value)
     End Sub
     Protected Sub btnSearch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSearch.ServerClick
         DivLeftSelection.Visible = True
@@ -164,7 +164,7 @@ Partial Class EMR_DocLabResults
             txtDoctor.Focus()
             Call RunScript("ShowError('Warning','Select a valid doctor');")
         Else
-            loadDiagnosis(False)
+            LoadProcedures(False)
             btCopy.Visible = True
         End If
 
@@ -201,7 +201,7 @@ Partial Class EMR_DocLabResults
             If SaveFavourite() Then
                 Call RunScript("ShowSuccess();")
                 txtProcedure.Value = ""
-                loadDiagnosis(hidFav.Value)
+                LoadProcedures(hidFav.Value)
             End If
         Else
             Dim dt As New DataTable()
@@ -218,7 +218,7 @@ Partial Class EMR_DocLabResults
             hidCopyDocTo.Value = String.Empty
             txtCopyDocFrom.Value = String.Empty
             txtCopyDocTo.Value = String.Empty
-            loadDiagnosis(False)
+            LoadProcedures(False)
             divCopy.Visible = False
             btCopy.Visible = True
             btSave.Visible = True
@@ -259,7 +259,7 @@ Partial Class EMR_DocLabResults
             txtDoctor.Focus()
             Call RunScript("ShowError('Warning','Select a valid doctor');")
         Else
-            loadDiagnosis()
+            LoadProcedures()
             btCopy.Visible = True
         End If
 
