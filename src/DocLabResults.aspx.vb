@@ -13,8 +13,7 @@ Partial Class EMR_DocLabResults
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         DivLeftSelection.Visible = True
 
-        Dim gen As New GenFunction
-        gen.CheckSession()
+        _genFun.CheckSession()
         If IsPostBack = False Then
             Dim dt As New DataTable()
 
@@ -60,7 +59,6 @@ Partial Class EMR_DocLabResults
             End If
             Return True
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
 
             Call RunScript("ShowError('Error','Failed to Load Procedure.');")
@@ -106,7 +104,6 @@ Partial Class EMR_DocLabResults
 
         Catch ex As Exception
 
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
 
             Call RunScript("ShowError('Error','Items Cannot be Saved.');")
@@ -140,7 +137,6 @@ Partial Class EMR_DocLabResults
 
             Return False
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
 
             Call RunScript("ShowError('Error','Failed to Save LabResult Favourites.');")
