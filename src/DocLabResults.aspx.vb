@@ -20,7 +20,7 @@ Partial Class EMR_DocLabResults
             hidDoctor.Value = Session.Item("DoCode")
             Dim DoBLL As New DoctorBLL
             Dim Criteria As Criteria
-            Dim result As New DoctorDto
+            Dim result As DoctorDto
             Criteria = New Criteria
             Criteria.Add("DoCode", "=", Session.Item("DoCode"), "")
             result = DoBLL.Retrieve(Criteria)(0)
@@ -39,7 +39,7 @@ Partial Class EMR_DocLabResults
     Private Function LoadProcedures(Optional ByVal bFavourites As Boolean = True) As Boolean
         Dim DocLabResultsBLL As New DocLabResultsBLL()
 
-        Dim dt As New DataTable()
+        Dim dt As DataTable
         hidFav.Value = bFavourites
         Try
             If hidDoctor.Value <> "" Then
@@ -76,7 +76,7 @@ Partial Class EMR_DocLabResults
             For i As Integer = 0 To grdProcedure.Rows.Count - 1
 
                 Dim Result_Dto As New DocLabResultsDto()
-                Dim chkMark As New HtmlInputCheckBox()
+                Dim chkMark As HtmlInputCheckBox
 
                 If (CType(grdProcedure.Rows(i).FindControl("hdnPrevValue"), HtmlInputHidden).Value = "Y") Or CType(grdProcedure.Rows(i).FindControl("chkMark"), HtmlInputCheckBox).Checked = True Then
                     blnFavs = True
@@ -115,7 +115,7 @@ Partial Class EMR_DocLabResults
 
     Public Function FavouriteCopyAndSave() As Boolean
         Try
-            Dim _dtData As New DataTable()
+            Dim _dtData As DataTable
             Dim lst_Dto As New List(Of DocLabResultsDto)
             Dim _BLL As New DocLabResultsBLL()
             _dtData = _BLL.GetDoctorFavorites(hidCopyDocFrom.Value)
@@ -178,7 +178,7 @@ Partial Class EMR_DocLabResults
 
         Dim DoBLL As New DoctorBLL
         Dim Criteria As Criteria
-        Dim result As New DoctorDto
+        Dim result As DoctorDto
         Criteria = New Criteria
         Criteria.Add("DoCode", "=", Session.Item("DoCode"), "")
         result = DoBLL.Retrieve(Criteria)(0)
