@@ -16,8 +16,7 @@ Public Class EMR_DoctorLookup
     End Property
 
     Public Sub ProcessRequest(ByVal context As HttpContext) Implements IHttpHandler.ProcessRequest
-        Dim gen As New GenFunction
-        gen.CheckSession()
+        Call New GenFunction().CheckSession()
         Dim Criteria As New Criteria
         Criteria.Add("DocName", "LIKE", "%" & context.Request("q") & "%", "")
         Dim doctors As List(Of DoctorDto) = New DoctorBLL().Retrieve(Criteria)
